@@ -132,6 +132,7 @@ Partial Class frm_Feedback
         '
         'n_icon
         '
+        Me.n_icon.ContextMenuStrip = Me.ContextMenuStrip1
         Me.n_icon.Visible = True
         '
         'ContextMenuStrip1

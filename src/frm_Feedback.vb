@@ -19,7 +19,7 @@ Public Class frm_Feedback
         Me.Close()
     End Sub
 
-    Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click
+    Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click, OpenToolStripMenuItem1.Click
         Dim ofd As OpenFileDialog = New OpenFileDialog
         Dim hh As Integer
         Dim bhe As Byte
@@ -91,7 +91,7 @@ Public Class frm_Feedback
         End If
     End Sub
 
-    Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
+    Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click, SaveToolStripMenuItem1.Click
         Dim SFD As New SaveFileDialog
         With SFD
             .CheckPathExists = True
