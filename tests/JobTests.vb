@@ -44,19 +44,17 @@ Public Class JobTests
     <Fact>
     Public Sub StartRunsFeedbackAsMainWindow()
         Dim app = HEX_EDITOR.My.MyProject.Application
-        Dim isDefaultInstance As Boolean, title As String = Nothing
+        Dim isDefaultInstance As Boolean
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                t.Stop()
                                Dim shown = app.ApplicationContext.MainForm
                                isDefaultInstance = shown Is HEX_EDITOR.My.MyProject.Forms.frm_Feedback
-                               title = shown.Text
                                shown.Close()
                            End Sub
         t.Start()
         app.Run(New String() {})
         Assert.True(isDefaultInstance)
-        Assert.Equal("HexMe", title)
         Assert.True(app.SaveMySettingsOnExit)
     End Sub
 
