@@ -171,7 +171,7 @@ Public Class frm_Feedback
 
     Public Function BinarF(ByVal FilePath As String) As Byte()
         Try
-            Dim fs As FileStream = File.OpenRead(FilePath)
+            Using fs As FileStream = File.OpenRead(FilePath)
             fs.Seek(0, SeekOrigin.Begin)
             Dim len As Integer = 512000
             ' Length minus one is the top index, so an empty file gives an empty array. On failure
@@ -184,6 +184,7 @@ Public Class frm_Feedback
             Next
             fs.Close()
             Return data
+            End Using
         Catch ex As Exception
             TextBox1.Text = "ERROR"
         End Try

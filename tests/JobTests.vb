@@ -76,6 +76,18 @@ Public Class JobTests
             Open(m, p)
         End Using
         Assert.Equal("ERROR", m.TextBox1.Text)
+
+        ' Over 2 GB: reading fails once the file is open, and the file must not stay locked after it.
+        Dim big = TempFile(New Byte() {})
+        Using fs As New FileStream(big, FileMode.Open)
+            fs.SetLength(3000000000L)
+        End Using
+        m.TextBox1.Text = ""
+        Open(m, big)
+        Assert.Equal("ERROR", m.TextBox1.Text)
+        Using fs As New FileStream(big, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+            fs.SetLength(0)
+        End Using
     End Sub
 
     <Fact>
