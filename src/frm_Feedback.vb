@@ -28,7 +28,7 @@ Public Class frm_Feedback
         Dim ascii As String = ""
         Dim show As String = ""
         If (ofd.ShowDialog = Windows.Forms.DialogResult.OK) Then
-            Dim b As Byte() = BinarF(ofd.FileName)
+            Dim b As Byte() = ReadBinaryFile(ofd.FileName)
             If b Is Nothing Then Exit Sub
             hh = 0
             Dim n As Integer = b.Length - 1
@@ -125,11 +125,11 @@ Public Class frm_Feedback
             ascii = ""
             l = 0
 
-            ' fsu accepts only upper-case hex digits, hence UCase first. Spaces, line breaks and
-            ' any other typed characters are dropped.
+            ' IsHexDigit accepts only upper-case hex digits, hence UCase first. Spaces, line breaks
+            ' and any other typed characters are dropped.
             For l = 0 To hexdata.Length - 1
 
-                If fsu(hexdata.Substring(l, 1)) Then ascii = ascii & hexdata.Substring(l, 1)
+                If IsHexDigit(hexdata.Substring(l, 1)) Then ascii = ascii & hexdata.Substring(l, 1)
 
                 If ascii.Length = 256 Then
                     show = show & ascii
@@ -148,7 +148,7 @@ Public Class frm_Feedback
             ' Digits are taken in pairs, and an odd last digit is dropped.
             For l = 0 To txt.Length - 2 Step 2
 
-                ascii = ascii & Chr(HTD(txt.Substring(l, 2)))
+                ascii = ascii & Chr(HexToByte(txt.Substring(l, 2)))
 
                 If ascii.Length = 256 Then
                     show = show & ascii
@@ -169,7 +169,7 @@ Public Class frm_Feedback
     End Sub
 
 
-    Public Function BinarF(ByVal FilePath As String) As Byte()
+    Public Function ReadBinaryFile(ByVal FilePath As String) As Byte()
         Try
             Using fs As FileStream = File.OpenRead(FilePath)
             fs.Seek(0, SeekOrigin.Begin)
@@ -193,7 +193,7 @@ Public Class frm_Feedback
     End Function
 
 
-    Function fsu(ByVal a As String) As Boolean
+    Function IsHexDigit(ByVal a As String) As Boolean
         Select Case a
             Case "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "A", "B", "C", "D", "E", "F"
                 Return True
@@ -226,7 +226,7 @@ Public Class frm_Feedback
         fsss.Close()
     End Sub
 
-    Function HTD(ByVal a As String) As Byte
+    Function HexToByte(ByVal a As String) As Byte
         ' Val returns a Double that is narrowed to Byte. Two hex digits stay in 0 to 255, so "7F"
         ' gives 127.
         Return Val("&H" & a)
