@@ -21,40 +21,40 @@ Public Class frm_Feedback
 
     Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click, OpenToolStripMenuItem1.Click
         Dim ofd As OpenFileDialog = New OpenFileDialog
-        Dim hh As Integer
-        Dim bhe As Byte
-        Dim h As String = ""
+        Dim i As Integer
+        Dim value As Byte
+        Dim dump As String = ""
         Dim hexdata As String = ""
         Dim ascii As String = ""
         Dim show As String = ""
         If (ofd.ShowDialog = Windows.Forms.DialogResult.OK) Then
             Dim b As Byte() = ReadBinaryFile(ofd.FileName)
             If b Is Nothing Then Exit Sub
-            hh = 0
+            i = 0
             Dim n As Integer = b.Length - 1
 
-            bhe = 0
+            value = 0
 
-            h = ""
+            dump = ""
             hexdata = ""
             ascii = ""
             show = ""
 
-            For hh = 0 To n
-                bhe = b(hh)
-                If bhe < 16 Then
-                    hexdata = hexdata & "0" & Hex(bhe)
+            For i = 0 To n
+                value = b(i)
+                If value < 16 Then
+                    hexdata = hexdata & "0" & Hex(value)
                 Else
-                    hexdata = hexdata & Hex(bhe)
+                    hexdata = hexdata & Hex(value)
                 End If
-                Select Case bhe
+                Select Case value
                     ' NUL, tab and line-break bytes show as "." so the data cannot shift or split
                     ' a dump row on screen.
                     Case 0, 9, 10, 11, 12, 13
                         ascii = ascii & "."
 
                     Case Else
-                        ascii = ascii & Chr(bhe)
+                        ascii = ascii & Chr(value)
 
                 End Select
                 ' Each byte adds one character to the text column, so its length counts bytes in
@@ -71,10 +71,10 @@ Public Class frm_Feedback
                 End If
 
 
-                ' Rows are flushed into h in chunks so the growing string is not copied on every
-                ' byte.
+                ' Rows are flushed into dump in chunks so the growing string is not copied on
+                ' every byte.
                 If show.Length > 4096 Then
-                    h = h & show
+                    dump = dump & show
                     show = ""
                 End If
 
@@ -85,8 +85,8 @@ Public Class frm_Feedback
             Do Until hexdata.Length >= 48
                 hexdata = hexdata & " "
             Loop
-            h = h & show & hexdata & "  " & ascii
-            TextBox1.Text = h
+            dump = dump & show & hexdata & "  " & ascii
+            TextBox1.Text = dump
             Me.Text = "HexMe     [" & ofd.FileName & "]"
         End If
     End Sub
@@ -173,10 +173,9 @@ Public Class frm_Feedback
         Try
             Using fs As FileStream = File.OpenRead(FilePath)
             fs.Seek(0, SeekOrigin.Begin)
-            Dim len As Integer = 512000
             ' Length minus one is the top index, so an empty file gives an empty array. On failure
             ' nothing is returned, and the caller then stops.
-            len = fs.Length - 1
+            Dim len As Integer = fs.Length - 1
             Dim data(len) As Byte
             Dim i As Integer
             For i = 0 To len
@@ -205,25 +204,25 @@ Public Class frm_Feedback
 
     Public Sub SAVEASCII(ByVal path As String, ByVal data As String)
         Dim i, ii As Integer
-        Dim fsss As FileStream = File.Create(path)
-        fsss.Seek(ii, SeekOrigin.Begin)
-        Dim sct As String
-        sct = ""
+        Dim fs As FileStream = File.Create(path)
+        fs.Seek(ii, SeekOrigin.Begin)
+        Dim chunk As String
+        chunk = ""
 
         For i = 0 To data.Length - 1
             If i < data.Length - 256 Then
-                sct = data.Substring(i, 256)
+                chunk = data.Substring(i, 256)
             Else
-                sct = data.Substring(i)
+                chunk = data.Substring(i)
             End If
             ' With the loop's step, each pass moves 256 characters. A 600-character string is
             ' written as 256, 256 and 88.
             i = i + 255
-            For ii = 0 To sct.Length - 1
-                fsss.WriteByte(Asc(sct.Substring(ii, 1)))
+            For ii = 0 To chunk.Length - 1
+                fs.WriteByte(Asc(chunk.Substring(ii, 1)))
             Next
         Next
-        fsss.Close()
+        fs.Close()
     End Sub
 
     Function HexToByte(ByVal a As String) As Byte
