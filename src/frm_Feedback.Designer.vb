@@ -33,7 +33,7 @@ Partial Class frm_Feedback
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.HexEditorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.HexConverterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OptionToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
         Me.n_icon = New System.Windows.Forms.NotifyIcon(Me.components)
@@ -71,7 +71,7 @@ Partial Class frm_Feedback
         '
         'FileToolStripMenuItem
         '
-        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenToolStripMenuItem, Me.SaveToolStripMenuItem, Me.SaveAsTextToolStripMenuItem, Me.ToolStripSeparator1, Me.ExitToolStripMenuItem, Me.ToolStripSeparator2, Me.HexEditorToolStripMenuItem, Me.OptionToolStripMenuItem})
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenToolStripMenuItem, Me.SaveToolStripMenuItem, Me.SaveAsTextToolStripMenuItem, Me.ToolStripSeparator1, Me.ExitToolStripMenuItem, Me.ToolStripSeparator2, Me.HexConverterToolStripMenuItem, Me.OptionToolStripMenuItem})
         Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
         Me.FileToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
         Me.FileToolStripMenuItem.Text = "&File"
@@ -110,11 +110,11 @@ Partial Class frm_Feedback
         Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
         Me.ToolStripSeparator2.Size = New System.Drawing.Size(154, 6)
         '
-        'HexEditorToolStripMenuItem
+        'HexConverterToolStripMenuItem
         '
-        Me.HexEditorToolStripMenuItem.Name = "HexEditorToolStripMenuItem"
-        Me.HexEditorToolStripMenuItem.Size = New System.Drawing.Size(157, 22)
-        Me.HexEditorToolStripMenuItem.Text = "&Hex Converter"
+        Me.HexConverterToolStripMenuItem.Name = "HexConverterToolStripMenuItem"
+        Me.HexConverterToolStripMenuItem.Size = New System.Drawing.Size(157, 22)
+        Me.HexConverterToolStripMenuItem.Text = "&Hex Converter"
         '
         'OptionToolStripMenuItem
         '
@@ -207,7 +207,7 @@ Partial Class frm_Feedback
     Friend WithEvents OpenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents HexEditorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HexConverterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveAsTextToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OptionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CreditsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -2,11 +2,11 @@ Imports System.IO
 Public Class frm_Feedback
     Dim w As StreamWriter
     Dim r As StreamReader
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frm_Feedback_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         n_icon.Icon = Me.Icon
     End Sub
 
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frm_Feedback_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
 
         TextBox1.Width = Me.DisplayRectangle.Width
         TextBox1.Top = Me.DisplayRectangle.Top + MenuStrip1.Height
@@ -237,9 +237,9 @@ Public Class frm_Feedback
         frm_About.Show()
     End Sub
 
-    Private Sub HexEditorToolStripMenuItem_Click( _
+    Private Sub HexConverterToolStripMenuItem_Click( _
       ByVal sender As System.Object, _
-      ByVal e As System.EventArgs) Handles HexEditorToolStripMenuItem.Click
+      ByVal e As System.EventArgs) Handles HexConverterToolStripMenuItem.Click
         frm_Converter.Show()
     End Sub
 

@@ -139,7 +139,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub HexConverterConvertsBothWays()
-        Main().HexEditorToolStripMenuItem.PerformClick()
+        Main().HexConverterToolStripMenuItem.PerformClick()
         Dim c = HEX_EDITOR.My.MyProject.Forms.frm_Converter
         Assert.True(c.Visible)
         c.TextBox1.Text = "255"
