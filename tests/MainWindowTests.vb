@@ -1,5 +1,5 @@
-' Each job driven through frm_Feedback's own menu items, with Mono's dialogs answered as a user would.
-Public Class JobTests
+' The start and each menu item of frm_Feedback, driven as a user would, with Mono's dialogs answered.
+Public Class MainWindowTests
 
     ' The main window as the program's own My.Forms holds it; frm_Options writes to this one too.
     Private Shared Function Main() As HEX_EDITOR.frm_Feedback
