@@ -181,7 +181,6 @@ Public Class frm_Feedback
             For i = 0 To len
                 data(i) = fs.ReadByte
             Next
-            fs.Close()
             Return data
             End Using
         Catch ex As Exception
